@@ -27,7 +27,9 @@ Partial Class IP_IPListDetail
     End Sub
 
     Sub BindData(ByVal dte As String)
-
+        _dt = _IPAdmissionBLL.GetIPList(dte)
+        rptIPList.DataSource = _dt
+        rptIPList.DataBind()
     End Sub
 
 End Class
