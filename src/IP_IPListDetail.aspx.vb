@@ -20,8 +20,7 @@ Partial Class IP_IPListDetail
         If Not IsPostBack Then
             Call BindData(mdte)
             ' Later pages read this outlet code from the session.
-            Dim OutletCode As String = _IPAdmissionBLL.GetOuCode(Session("HoCode"))
-            Session("OutletCode") = OutletCode
+            Session("OutletCode") = _IPAdmissionBLL.GetOuCode(Session("HoCode"))
 
         End If
     End Sub
