@@ -38,8 +38,7 @@ Public Class ip_iplistdetail_aspx
 
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control3() As HtmlTitle
-        Dim title As New HtmlTitle()
-        Return title
+        Return New HtmlTitle()
     End Function
 
     <DebuggerNonUserCode()>
@@ -284,8 +283,8 @@ Public Class ip_iplistdetail_aspx
         literal.SetDataBoundString(7, Convert.ToString(item.DataItem("bdc_no"), CultureInfo.CurrentCulture))
         literal.SetDataBoundString(8, Convert.ToString(item.DataItem("DOC_NAME"), CultureInfo.CurrentCulture))
         literal.SetDataBoundString(9, Convert.ToString(item.DataItem("RSC_DESC"), CultureInfo.CurrentCulture))
-        literal.SetDataBoundString(10, Convert.ToString("<img id='btnEdit' src='../img/Edit.png' CssClass ='btnclass'  alt='' title ='Edit Bill' />", CultureInfo.CurrentCulture))
-        literal.SetDataBoundString(11, Convert.ToString("<img id='btnremove' src='../Img/Clear.png' CssClass ='btnclass'  alt='' title ='Cancel Bill' />", CultureInfo.CurrentCulture))
+        literal.SetDataBoundString(10, "<img id='btnEdit' src='../img/Edit.png' CssClass ='btnclass'  alt='' title ='Edit Bill' />")
+        literal.SetDataBoundString(11, "<img id='btnremove' src='../Img/Clear.png' CssClass ='btnclass'  alt='' title ='Cancel Bill' />")
     End Sub
 
     <DebuggerNonUserCode()>
